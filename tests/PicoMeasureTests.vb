@@ -97,4 +97,17 @@ Public Class PicoMeasureTests
         Assert.Empty(My.Settings.testDevices)
         Assert.Empty(config.testDevicesComboBox.Items)
     End Sub
+
+    <Fact>
+    Public Sub SaveKeepsTheDeviceListAcrossAReload()
+        Dim names = {"DUT1", "DUT2"}
+        Dim config = OpenConfig()
+        AddDevice(config, names(0))
+        AddDevice(config, names(1))
+        config.Button1.PerformClick()
+
+        My.Settings.Reload()
+        Assert.Equal(names, My.Settings.testDevices.Cast(Of String)())
+        Assert.Equal(names, My.Forms.frmMain.lstTestDevices.Items.Cast(Of String)())
+    End Sub
 End Class
