@@ -13,8 +13,8 @@ Module sharedData
     ''' file is left as it is, so that its data is never wiped.
     ''' </summary>
     Public Sub fileCreatedby(file As String)
-        If Not My.Computer.FileSystem.FileExists(file) Then
-            My.Computer.FileSystem.WriteAllText(file, "Created by " & Environment.UserName & " on " & DateTime.Now.ToString() & vbCrLf, False)
+        If Not IO.File.Exists(file) Then
+            IO.File.WriteAllText(file, "Created by " & Environment.UserName & " on " & DateTime.Now.ToString() & vbCrLf)
         End If
     End Sub
 End Module

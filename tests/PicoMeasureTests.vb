@@ -72,7 +72,7 @@ Public Class PicoMeasureTests
         AddDevice(config, "DUT1")
         AddDevice(config, "DUT2")
 
-        Assert.StartsWith("Created by " & Environment.UserName & " on ", File.ReadAllText(WorkFile("DUT1")).TrimStart(ChrW(&HFEFF)))
+        Assert.StartsWith("Created by " & Environment.UserName & " on ", File.ReadAllText(WorkFile("DUT1")))
         Assert.Equal("data", File.ReadAllText(WorkFile("DUT2")))
         Assert.Equal({"DUT1", "DUT2"}, config.testDevicesComboBox.Items.Cast(Of String)())
         Assert.Equal({"DUT1", "DUT2"}, My.Settings.testDevices.Cast(Of String)())
@@ -100,14 +100,13 @@ Public Class PicoMeasureTests
 
     <Fact>
     Public Sub SaveKeepsTheDeviceListAcrossAReload()
-        Dim names = {"DUT1", "DUT2"}
         Dim config = OpenConfig()
-        AddDevice(config, names(0))
-        AddDevice(config, names(1))
+        AddDevice(config, "DUT1")
+        AddDevice(config, "DUT2")
         config.Button1.PerformClick()
 
         My.Settings.Reload()
-        Assert.Equal(names, My.Settings.testDevices.Cast(Of String)())
-        Assert.Equal(names, My.Forms.frmMain.lstTestDevices.Items.Cast(Of String)())
+        Assert.Equal({"DUT1", "DUT2"}, My.Settings.testDevices.Cast(Of String)())
+        Assert.Equal({"DUT1", "DUT2"}, My.Forms.frmMain.lstTestDevices.Items.Cast(Of String)())
     End Sub
 End Class
