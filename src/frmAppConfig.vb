@@ -67,6 +67,10 @@ Public Class frmAppConfig
 
     'Adds new devices to the list of available items
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnAddDevice.Click
+        ' A blank name, or one already listed in any case, would store a device with no work file of its own
+        If String.IsNullOrWhiteSpace(txtAddDevice.Text) OrElse testDevicesComboBox.FindStringExact(txtAddDevice.Text) >= 0 Then
+            Exit Sub
+        End If
         testDevicesComboBox.Items.Add(txtAddDevice.Text)
         workFile = WorkingDirectory & txtAddDevice.Text & ".txt"
         sharedData.fileCreatedby(workFile)
@@ -182,7 +186,7 @@ Public Class frmAppConfig
     End Sub
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub saveSettings()

@@ -71,7 +71,10 @@ Public Class PicoMeasureTests
         Dim config = OpenConfig()
         AddDevice(config, "DUT1")
         AddDevice(config, "DUT2")
+        AddDevice(config, "")
+        AddDevice(config, "dut1")
 
+        Assert.Equal(2, Directory.GetFiles(folder).Length)
         Assert.StartsWith("Created by " & Environment.UserName & " on ", File.ReadAllText(WorkFile("DUT1")))
         Assert.Equal("data", File.ReadAllText(WorkFile("DUT2")))
         Assert.Equal({"DUT1", "DUT2"}, config.testDevicesComboBox.Items.Cast(Of String)())
