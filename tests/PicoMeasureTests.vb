@@ -106,7 +106,7 @@ Public Class PicoMeasureTests
         Dim config = OpenConfig()
         AddDevice(config, "DUT1")
         AddDevice(config, "DUT2")
-        config.Button1.PerformClick()
+        config.btnSave.PerformClick()
 
         My.Settings.Reload()
         Assert.Equal({"DUT1", "DUT2"}, My.Settings.testDevices.Cast(Of String)())
