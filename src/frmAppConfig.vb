@@ -35,7 +35,7 @@ Public Class frmAppConfig
     End Sub
 
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txtPicoFolder.TextChanged
+    Private Sub txtPicoFolder_TextChanged(sender As Object, e As EventArgs) Handles txtPicoFolder.TextChanged
 
     End Sub
 
@@ -66,7 +66,7 @@ Public Class frmAppConfig
     End Sub
 
     'Adds new devices to the list of available items
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnAddDevice.Click
+    Private Sub btnAddDevice_Click(sender As Object, e As EventArgs) Handles btnAddDevice.Click
         ' A blank name, or one already listed in any case, would store a device with no work file of its own
         If String.IsNullOrWhiteSpace(txtAddDevice.Text) OrElse testDevicesComboBox.FindStringExact(txtAddDevice.Text) >= 0 Then
             Exit Sub
@@ -90,7 +90,7 @@ Public Class frmAppConfig
         txtAddDevice.Focus()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles btnRemoveDevice.Click
+    Private Sub btnRemoveDevice_Click(sender As Object, e As EventArgs) Handles btnRemoveDevice.Click
         'Removes the selected item from the list
         If String.IsNullOrEmpty((testDevicesComboBox.SelectedItem)) Then
             MsgBox("No item selected")
@@ -120,11 +120,11 @@ Public Class frmAppConfig
     End Sub
 
 
-    Private Sub txtValue_TextChanged(sender As Object, e As EventArgs) Handles txtAddDevice.TextChanged
+    Private Sub txtAddDevice_TextChanged(sender As Object, e As EventArgs) Handles txtAddDevice.TextChanged
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles txtWrkFolder.TextChanged
+    Private Sub txtWrkFolder_TextChanged(sender As Object, e As EventArgs) Handles txtWrkFolder.TextChanged
 
     End Sub
 
@@ -141,7 +141,7 @@ Public Class frmAppConfig
     End Sub
 
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles deleteFile.CheckedChanged
+    Private Sub deleteFile_CheckedChanged(sender As Object, e As EventArgs) Handles deleteFile.CheckedChanged
 
     End Sub
 
@@ -173,7 +173,7 @@ Public Class frmAppConfig
 
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged_2(sender As Object, e As EventArgs) Handles testDevicesComboBox.SelectedIndexChanged
+    Private Sub testDevicesComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles testDevicesComboBox.SelectedIndexChanged
         Dim cmbSource As ComboBox = CType(sender, ComboBox)
         If testDevicesComboBox.SelectedItem IsNot Nothing Then
             Dim user_str As String = CStr(testDevicesComboBox.SelectedItem)
