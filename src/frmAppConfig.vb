@@ -92,7 +92,7 @@ Public Class frmAppConfig
 
     Private Sub btnRemoveDevice_Click(sender As Object, e As EventArgs) Handles btnRemoveDevice.Click
         'Removes the selected item from the list
-        If String.IsNullOrEmpty((testDevicesComboBox.SelectedItem)) Then
+        If String.IsNullOrEmpty(testDevicesComboBox.SelectedItem) Then
             MsgBox("No item selected")
             Exit Sub
         End If
@@ -174,10 +174,8 @@ Public Class frmAppConfig
     End Sub
 
     Private Sub testDevicesComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles testDevicesComboBox.SelectedIndexChanged
-        Dim cmbSource As ComboBox = CType(sender, ComboBox)
         If testDevicesComboBox.SelectedItem IsNot Nothing Then
-            Dim user_str As String = CStr(testDevicesComboBox.SelectedItem)
-            TestDevice = user_str
+            TestDevice = CStr(testDevicesComboBox.SelectedItem)
         End If
     End Sub
 
